@@ -137,6 +137,9 @@ Public Class frmMain
         For Each Exp In CalculatedExps
             Call AddExpressionToList(Exp)
         Next
+
+        'ボタン等使用制御処理
+        Call lstCalculatedExps_SelectedIndexChanged(Me, New System.EventArgs)
     End Sub
 
 #End Region
@@ -395,10 +398,11 @@ Public Class frmMain
 
         '計算処理が正常終了
 
-        '計算結果の表示と、計算結果をリストに追加
-        Me.txtExpression.Text = Me.Calculator.GetCalculatedExpression
+        '計算結果をリストに追加し、ボタン等使用制御処理の後で計算結果を表示
         'リストに追加するメソッド内で、計算式とその結果を追加する
-        Call AddExpressionToList(txtExpression.Text)
+        Call AddExpressionToList(Me.Calculator.GetCalculatedExpression)
+        Call lstCalculatedExps_SelectedIndexChanged(Me, New System.EventArgs)
+        Me.txtExpression.Text = Me.Calculator.GetCalculatedExpression
 
         '計算終了後のフォーカス
         Call Me.SetFocus()
@@ -422,8 +426,8 @@ Public Class frmMain
     End Sub
 
     ''' <summary>
-    ''' This is also called directly after loading, removing and clearing, so the buttons follow the
-    ''' current item count and selection.
+    ''' This is also called directly after calculating, loading, dropping, removing and clearing, so
+    ''' the buttons follow the current item count and selection.
     ''' </summary>
     Private Sub lstCalculatedExps_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles lstCalculatedExps.SelectedIndexChanged
         '選択状態に応じて各種ボタンを制御し、選択中の計算式を表示する
