@@ -172,33 +172,36 @@ Public Class frmMainTests
         Assert.Equal(2, Settings.ViewMode)
     End Sub
 
+    'オプションを開いた時の表示(終了時に確認しない, フルモード)
+    Private OptionShown As Boolean()
+
+    'オプションで「終了時に確認しない」と簡易モードを選び、OKかキャンセルを押す
+    Private Function AnswerOption(ByVal OK As Boolean) As DialogAnswer
+        Return New DialogAnswer(Function(f) TypeOf f Is dlgOption, Sub(f)
+                                                                       Dim dlg As dlgOption = f
+                                                                       OptionShown = {dlg.chkExitCheck.Checked, dlg.rdbFullMode.Checked}
+                                                                       dlg.chkExitCheck.Checked = True
+                                                                       dlg.rdbAdvanceMode.Checked = True
+                                                                       If OK Then dlg.btnOK.PerformClick() Else dlg.btnCancel.PerformClick()
+                                                                   End Sub)
+    End Function
+
     <Fact>
     Public Sub Options_OkAppliesAndCancelKeeps()
         Settings.IsExitCheck = True
-        Using Answer As New DialogAnswer(Function(f) TypeOf f Is dlgOption, Sub(f)
-                                                                                Dim dlg As dlgOption = f
-                                                                                Assert.False(dlg.chkExitCheck.Checked)
-                                                                                Assert.True(dlg.rdbFullMode.Checked)
-                                                                                dlg.chkExitCheck.Checked = True
-                                                                                dlg.rdbAdvanceMode.Checked = True
-                                                                                dlg.btnCancel.PerformClick()
-                                                                            End Sub)
+        Using Answer = AnswerOption(False)
             frm.mm_File_Option.PerformClick()
             Assert.True(Answer.Answered)
         End Using
+        Assert.Equal({False, True}, OptionShown)
         Assert.True(Settings.IsExitCheck)
         Assert.Equal(frmMain.FULLWIDTH, frm.Width)
 
-        Using Answer As New DialogAnswer(Function(f) TypeOf f Is dlgOption, Sub(f)
-                                                                                Dim dlg As dlgOption = f
-                                                                                Assert.False(dlg.chkExitCheck.Checked)
-                                                                                dlg.chkExitCheck.Checked = True
-                                                                                dlg.rdbAdvanceMode.Checked = True
-                                                                                dlg.btnOK.PerformClick()
-                                                                            End Sub)
+        Using Answer = AnswerOption(True)
             frm.mm_File_Option.PerformClick()
             Assert.True(Answer.Answered)
         End Using
+        Assert.Equal({False, True}, OptionShown)
         Assert.False(Settings.IsExitCheck)
         Assert.Equal(1, Settings.ViewMode)
         Assert.Equal(frmMain.ADVANCEWIDTH, frm.Width)
