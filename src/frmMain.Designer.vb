@@ -367,7 +367,7 @@ Partial Class frmMain
         'mm_File_Exit
         '
         Me.mm_File_Exit.Name = "mm_File_Exit"
-        Me.mm_File_Exit.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.X), System.Windows.Forms.Keys)
+        Me.mm_File_Exit.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.Q), System.Windows.Forms.Keys)
         Me.mm_File_Exit.Size = New System.Drawing.Size(233, 22)
         Me.mm_File_Exit.Text = "終了(&X)"
         '

@@ -185,9 +185,7 @@ Public Class frmMain
 
         'リストボックスに追加
         For Each Exp In CalculatedExps
-            ' Entries are skipped when FindString matches an existing item. FindString is a
-            ' case-insensitive prefix match, so an entry that begins with the new text also counts
-            ' as a duplicate.
+            ' Entries are skipped when FindStringExact matches an existing item, ignoring case.
             Call AddExpressionToList(Exp)
         Next
 
@@ -416,7 +414,7 @@ Public Class frmMain
     Private Sub AddExpressionToList(ByVal Expression As String)
         'リストに追加
 
-        If Me.lstCalculatedExps.FindString(Expression) = -1 Then
+        If Me.lstCalculatedExps.FindStringExact(Expression) = -1 Then
             'リストにかぶって追加されないので追加する
             Me.lstCalculatedExps.Items.Add(Expression)
         Else
@@ -543,7 +541,7 @@ Public Class frmMain
             sw.Close()
 
         Catch ex As Exception
-
+            MsgBox("LCEファイルの書き込みに失敗しました。", MsgBoxStyle.Critical, "エラー")
         End Try
 
     End Function
@@ -557,10 +555,16 @@ Public Class frmMain
 
         ' Each entry must hold "=" with a number after it. Index 1 is the text between the first
         ' and second "=". For example, "1+2=3" and "4*5=20" give 3 + 20 = 23.
-        For Each Exp As String In Me.lstCalculatedExps.Items
-            '各式の值を抽出
-            SumOfExps += CDbl(Exp.Split(New Char() {"="c})(1))
-        Next
+        Try
+            For Each Exp As String In Me.lstCalculatedExps.Items
+                '各式の值を抽出
+                SumOfExps += CDbl(Exp.Split(New Char() {"="c})(1))
+            Next
+        Catch ex As Exception
+            '計算結果のない項目(空行など)があれば、合計しない
+            MsgBox("計算結果のない項目があるため、合計できません。", MsgBoxStyle.Critical, "エラー")
+            Exit Sub
+        End Try
 
         'メッセージボックス表示
         MsgBox(SumOfExps, , "各式計を合計")
@@ -572,10 +576,16 @@ Public Class frmMain
 
         Dim SumOfExps As Decimal
 
-        For Each Exp As String In Me.lstCalculatedExps.Items
-            '各式の值を抽出
-            SumOfExps += CDbl(Exp.Split(New Char() {"="c})(1))
-        Next
+        Try
+            For Each Exp As String In Me.lstCalculatedExps.Items
+                '各式の值を抽出
+                SumOfExps += CDbl(Exp.Split(New Char() {"="c})(1))
+            Next
+        Catch ex As Exception
+            '計算結果のない項目(空行など)があれば、平均しない
+            MsgBox("計算結果のない項目があるため、平均できません。", MsgBoxStyle.Critical, "エラー")
+            Exit Sub
+        End Try
 
         ' The button is enabled only when the list has at least one item, so Count is never zero
         ' here. For example, 23 / 2 gives 11.5.

@@ -93,8 +93,12 @@ Public Class frmMainTests
     End Sub
 
     <Fact>
-    Public Sub Edit_BackDropsLastCharacterAndAllClearEmpties()
+    Public Sub Edit_BackDropsLastCharacterAllClearEmptiesAndCtrlXDoesNotExit()
         frm.txtExpression.Text = "12+3"
+        'Ctrl+Xはテキストボックスの切り取りに残し、終了のショートカットにしない
+        Dim KeyDown As Message = Message.Create(frm.txtExpression.Handle, &H100, New IntPtr(Keys.X), IntPtr.Zero)
+        Assert.False(GetType(Control).GetMethod("ProcessCmdKey", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(frm.txtExpression, {KeyDown, Keys.Control Or Keys.X}))
+        Assert.False(frm.IsDisposed)
         frm.btnBack.PerformClick()
         Assert.Equal("12+", frm.txtExpression.Text)
         frm.btnAC.PerformClick()
@@ -128,6 +132,11 @@ Public Class frmMainTests
         Calculate("4*5")
         Assert.Equal("23", ShownMessage("各式計を合計", frm.btnExpsFuncs_Sum))
         Assert.Equal("11.5", ShownMessage("各式計の平均", frm.btnExpsFuncs_Average))
+
+        '計算結果のない行を読み込んだ時
+        Drop(LceFile("メモ"))
+        Assert.Equal("計算結果のない項目があるため、合計できません。", ShownMessage("エラー", frm.btnExpsFuncs_Sum))
+        Assert.Equal("計算結果のない項目があるため、平均できません。", ShownMessage("エラー", frm.btnExpsFuncs_Average))
     End Sub
 
     <Fact>
@@ -140,6 +149,17 @@ Public Class frmMainTests
             Assert.True(Answer.Answered)
         End Using
         Assert.Equal(File.ReadAllBytes(Source), File.ReadAllBytes(Target))
+
+        '書き込めない場所(無いフォルダ)を選んだ時
+        Dim ErrorText As String = Nothing
+        Using Answer As New DialogAnswer(Function(f) f.Text = "ファイルを保存", Sub(f) DialogAnswer.ChooseFile(f, Path.Combine(Target & ".dir", "x.lce"))),
+              ErrorAnswer As New DialogAnswer(Function(f) f.Text = "エラー", Sub(f)
+                                                                              ErrorText = DialogAnswer.MessageText(f)
+                                                                              f.Close()
+                                                                          End Sub)
+            frm.tb_Write.PerformClick()
+        End Using
+        Assert.Equal("LCEファイルの書き込みに失敗しました。", ErrorText)
     End Sub
 
     <Fact>
