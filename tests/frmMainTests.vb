@@ -51,14 +51,14 @@ Public Class frmMainTests
         Return e.Effect
     End Function
 
-    'メッセージボックスの本文を読んで閉じる
-    Private Function ShownMessage(ByVal Caption As String, ByVal Button As Button) As String
+    'クリックで開いたメッセージボックスの本文を読んで閉じる
+    Private Function ShownMessage(ByVal Caption As String, ByVal Click As Action) As String
         Dim Message As String = Nothing
         Using Answer As New DialogAnswer(Function(f) f.Text = Caption, Sub(f)
                                                                          Message = DialogAnswer.MessageText(f)
                                                                          f.Close()
                                                                      End Sub)
-            Button.PerformClick()
+            Click()
         End Using
         Return Message
     End Function
@@ -130,13 +130,13 @@ Public Class frmMainTests
     Public Sub SumAndAverage_ShowTheResultsInAMessageBox()
         Calculate("1+2")
         Calculate("4*5")
-        Assert.Equal("23", ShownMessage("各式計を合計", frm.btnExpsFuncs_Sum))
-        Assert.Equal("11.5", ShownMessage("各式計の平均", frm.btnExpsFuncs_Average))
+        Assert.Equal("23", ShownMessage("各式計を合計", AddressOf frm.btnExpsFuncs_Sum.PerformClick))
+        Assert.Equal("11.5", ShownMessage("各式計の平均", AddressOf frm.btnExpsFuncs_Average.PerformClick))
 
         '計算結果のない行を読み込んだ時
         Drop(LceFile("メモ"))
-        Assert.Equal("計算結果のない項目があるため、合計できません。", ShownMessage("エラー", frm.btnExpsFuncs_Sum))
-        Assert.Equal("計算結果のない項目があるため、平均できません。", ShownMessage("エラー", frm.btnExpsFuncs_Average))
+        Assert.Equal("計算結果のない項目があるため、合計できません。", ShownMessage("エラー", AddressOf frm.btnExpsFuncs_Sum.PerformClick))
+        Assert.Equal("計算結果のない項目があるため、平均できません。", ShownMessage("エラー", AddressOf frm.btnExpsFuncs_Average.PerformClick))
     End Sub
 
     <Fact>
@@ -151,15 +151,9 @@ Public Class frmMainTests
         Assert.Equal(File.ReadAllBytes(Source), File.ReadAllBytes(Target))
 
         '書き込めない場所(無いフォルダ)を選んだ時
-        Dim ErrorText As String = Nothing
-        Using Answer As New DialogAnswer(Function(f) f.Text = "ファイルを保存", Sub(f) DialogAnswer.ChooseFile(f, Path.Combine(Target & ".dir", "x.lce"))),
-              ErrorAnswer As New DialogAnswer(Function(f) f.Text = "エラー", Sub(f)
-                                                                              ErrorText = DialogAnswer.MessageText(f)
-                                                                              f.Close()
-                                                                          End Sub)
-            frm.tb_Write.PerformClick()
+        Using Answer As New DialogAnswer(Function(f) f.Text = "ファイルを保存", Sub(f) DialogAnswer.ChooseFile(f, Path.Combine(Target & ".dir", "x.lce")))
+            Assert.Equal("LCEファイルの書き込みに失敗しました。", ShownMessage("エラー", AddressOf frm.tb_Write.PerformClick))
         End Using
-        Assert.Equal("LCEファイルの書き込みに失敗しました。", ErrorText)
     End Sub
 
     <Fact>
