@@ -23,7 +23,7 @@ Partial Class frmMain
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         Me.grpNewCalculate = New System.Windows.Forms.GroupBox
-        Me.Button1 = New System.Windows.Forms.Button
+        Me.btnRoot = New System.Windows.Forms.Button
         Me.btnPlus = New System.Windows.Forms.Button
         Me.btnMultiply = New System.Windows.Forms.Button
         Me.btnIs = New System.Windows.Forms.Button
@@ -79,7 +79,7 @@ Partial Class frmMain
         '
         'grpNewCalculate
         '
-        Me.grpNewCalculate.Controls.Add(Me.Button1)
+        Me.grpNewCalculate.Controls.Add(Me.btnRoot)
         Me.grpNewCalculate.Controls.Add(Me.btnPlus)
         Me.grpNewCalculate.Controls.Add(Me.btnMultiply)
         Me.grpNewCalculate.Controls.Add(Me.btnIs)
@@ -107,15 +107,15 @@ Partial Class frmMain
         Me.grpNewCalculate.TabStop = False
         Me.grpNewCalculate.Text = "新規計算"
         '
-        'Button1
+        'btnRoot
         '
-        Me.Button1.ForeColor = System.Drawing.Color.Red
-        Me.Button1.Location = New System.Drawing.Point(188, 195)
-        Me.Button1.Name = "Button1"
-        Me.Button1.Size = New System.Drawing.Size(54, 23)
-        Me.Button1.TabIndex = 14
-        Me.Button1.Text = "√"
-        Me.Button1.UseVisualStyleBackColor = True
+        Me.btnRoot.ForeColor = System.Drawing.Color.Red
+        Me.btnRoot.Location = New System.Drawing.Point(188, 195)
+        Me.btnRoot.Name = "btnRoot"
+        Me.btnRoot.Size = New System.Drawing.Size(54, 23)
+        Me.btnRoot.TabIndex = 14
+        Me.btnRoot.Text = "√"
+        Me.btnRoot.UseVisualStyleBackColor = True
         '
         'btnPlus
         '
@@ -600,7 +600,7 @@ Partial Class frmMain
     Friend WithEvents btnExpsFuncs_Sum As System.Windows.Forms.Button
     Friend WithEvents mm_File_Option As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripSeparator3 As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents btnRoot As System.Windows.Forms.Button
     Friend WithEvents btnExpsFuncs_Average As System.Windows.Forms.Button
 
 End Class

@@ -320,7 +320,7 @@ Public Class frmMain
 #Region "入力ボタン"
 
     '数字、演算記号のボタン
-    Private Sub InputButtons_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn0.Click, btn1.Click, btn2.Click, btn3.Click, btn4.Click, btn5.Click, btn6.Click, btn7.Click, btn8.Click, btn9.Click, btnPlus.Click, btnMinus.Click, btnMultiply.Click, btnDivide.Click, btnDot.Click, Button1.Click
+    Private Sub InputButtons_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn0.Click, btn1.Click, btn2.Click, btn3.Click, btn4.Click, btn5.Click, btn6.Click, btn7.Click, btn8.Click, btn9.Click, btnPlus.Click, btnMinus.Click, btnMultiply.Click, btnDivide.Click, btnDot.Click, btnRoot.Click
 
         'テキストボックスに文字を追加
         txtExpression.AppendText(sender.Text)

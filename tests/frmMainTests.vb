@@ -79,7 +79,7 @@ Public Class frmMainTests
         frm.btnPlus.PerformClick()
         frm.btn2.PerformClick()
         frm.btnMultiply.PerformClick()
-        frm.Button1.PerformClick()
+        frm.btnRoot.PerformClick()
         frm.btn9.PerformClick()
         'テキストボックスにEnterの文字メッセージを送る
         GetType(Control).GetMethod("ProcessKeyMessage", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(frm.txtExpression, {Message.Create(frm.txtExpression.Handle, &H102, New IntPtr(13), IntPtr.Zero)})
