@@ -10,7 +10,7 @@ Public Class frmMain
     Public Const ADVANCEHEIGHT As Integer = 317
     '詳細モード時のウィンドウサイズ
     Public Const FULLWIDTH As Integer = 613
-    Public Const FUllHEIGHT As Integer = 347
+    Public Const FULLHEIGHT As Integer = 347
 #End Region
 
 #Region "フィールド"
@@ -299,7 +299,7 @@ Public Class frmMain
         Me.Width = frmMain.FULLWIDTH
         ' Full mode must be wide enough to show the history and function groups that start at x =
         ' 283.
-        Me.Height = frmMain.FUllHEIGHT
+        Me.Height = frmMain.FULLHEIGHT
         'アプリケーション設定値を書き換え
         My.Settings.ViewMode = 2
 
